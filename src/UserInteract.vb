@@ -542,6 +542,39 @@ Public Class UserInteract
 
 #End Region
 
+#Region "ChangeVal"
+    ''' <summary>
+    ''' One step per tick of a held +/- label: 1/2 width up/down, 3/4 height, 5/6 speed, 7/8 tolerance.
+    ''' No value goes below 1. Only the control panel's labels are the defaults for new bodies; the
+    ''' object settings dialog passes its own labels and applies them to its body.
+    ''' </summary>
+    Public Sub ChangeVal(ByVal intArg As Integer, ByVal lblWidth As Label, ByVal lblHeight As Label, ByVal lblSpeed As Label, ByVal lblCDT As Label)
+        Select Case intArg
+            Case 1
+                lblWidth.Text += 1
+            Case 2
+                If lblWidth.Text > 1 Then lblWidth.Text -= 1
+            Case 3
+                lblHeight.Text += 1
+            Case 4
+                If lblHeight.Text > 1 Then lblHeight.Text -= 1
+            Case 5
+                lblSpeed.Text += 1
+            Case 6
+                If lblSpeed.Text > 1 Then lblSpeed.Text -= 1
+            Case 7
+                lblCDT.Text += 1
+            Case 8
+                If lblCDT.Text > 1 Then lblCDT.Text -= 1
+        End Select
+        If lblWidth Is frmControlPanel.lblWidth Then
+            szeObjGlobalSize = New Size(lblWidth.Text, lblHeight.Text)
+            intObjGlobalSpeed = lblSpeed.Text
+            intObjGlobalTolerance = lblCDT.Text
+        End If
+    End Sub
+#End Region
+
 #Region "SelectBySize from frmPrivateSettings"
     Public Sub SelectBySize(ByVal intID As Integer)
         Dim intSourceCell As Integer

@@ -11,6 +11,8 @@ Public Class frmAnimationSettings 'Animation settings initiates here
         ' Places the window 20 pixels to the right of the control panel, level with its top.
         Me.Location = New Point(frmControlPanel.Right + 20, frmControlPanel.Top) 'mimic the offset of its parent form
         imgPreview.Image = bmpDefaultFrame
+        ' Finish in a frame holder gives the body this interval until Apply changes it.
+        intGlobalInterval = txtInterval.Text
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -116,6 +116,29 @@ Public Class frmControlPanel
         tmrChangeVal.Stop()
     End Sub
 
+    ''' <summary>
+    ''' New bodies take their size, speed and tolerance from the panel's labels, and -1 means no body
+    ''' is the firefly yet. The panel opens with the brush groups cut off, as Label20_Click leaves it.
+    ''' </summary>
+    Private Sub frmControlPanel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        szeObjGlobalSize = New Size(lblWidth.Text, lblHeight.Text)
+        intObjGlobalSpeed = lblSpeed.Text
+        intObjGlobalTolerance = lblCDT.Text
+        intFireflySubscript = -1
+        Me.Height = 171
+    End Sub
+
+    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' 51 and 86 match the initial designer text of lblWidth and lblHeight.
+        lblWidth.Text = 51
+        szeObjGlobalSize.Width = 51
+    End Sub
+
+    Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        lblHeight.Text = 86
+        szeObjGlobalSize.Height = 86
+    End Sub
+
     Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
         ' 5 and 1 match the initial designer text of lblSpeed and lblCDT.
         lblSpeed.Text = 5
@@ -267,9 +290,9 @@ Public Class frmControlPanel
     ''' and when called from a Catch block that exception is not handled here.
     ''' </summary>
     Private Sub ResetGraphics()
-        frmGraphicsDevice.imgBackground.BackgroundImage = Image.FromFile(strDefDir & "\Content\Graphics\BCKGR.bmp")
-        bmpGreen = Image.FromFile(strDefDir & "\Content\Graphics\HB_g.bmp")
-        bmpBlue = Image.FromFile(strDefDir & "\Content\Graphics\HB_b.bmp")
+        frmGraphicsDevice.imgBackground.BackgroundImage = Image.FromFile(strDefDir & "/Content/Graphics/BCKGR.bmp")
+        bmpGreen = Image.FromFile(strDefDir & "/Content/Graphics/HB_g.bmp")
+        bmpBlue = Image.FromFile(strDefDir & "/Content/Graphics/HB_b.bmp")
     End Sub
     ''' <summary>
     ''' Only live objects are repainted. An object with speed above zero gets bmpGreen, and one with
