@@ -11,8 +11,9 @@ Public Class frmAbout
         Catch ex As Exception
             MsgBox("Help File Is Corrupted Or Missing!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Read I/O Error!")
         Finally
-            ' Running this in Finally closes the dialog whether or not the launch succeeded.
-            Dispose()
+            ' Running this in Finally closes the dialog whether or not the launch succeeded. Close ends
+            ' the modal loop, so the forms behind it are enabled again.
+            Close()
         End Try
     End Sub
 #End Region
