@@ -51,6 +51,39 @@ Module Program
         Raise(Forms.frmGraphicsDevice.imgBackground, If(intClicks = 2, "OnMouseDoubleClick", "OnMouseClick"), New MouseEventArgs(button, intClicks, 0, 0, 0))
     End Sub
 
+    ''' <summary>
+    ''' Puts the starting point at a world position and presses E there.
+    ''' </summary>
+    Function Spawn(ByVal intX As Integer, ByVal intY As Integer) As ObjectBody
+        Forms.frmGraphicsDevice.panStartingPoint.Location = New Point(intX, intY)
+        Key(Keys.E)
+        Key(Keys.E, True)
+        Return OBD.Last(Function(body) body.booIsAlive AndAlso body.ptrLocXY = New Point(intX, intY))
+    End Function
+
+    Sub Hold(ByVal lblKey As Label, ByVal tmr As Timer, ByVal intTicks As Integer)
+        Raise(lblKey, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Tick(tmr, intTicks)
+        Raise(lblKey, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
+    ''' <summary>
+    ''' A right click on the body's grid footprint, as a user opens its settings.
+    ''' </summary>
+    Function OpenSettings(ByVal body As ObjectBody) As Rust_Engine.frmPrivateSettings
+        PointAt(body.intLeft + 2, body.intBottom - 2)
+        MouseClick(MouseButtons.Right)
+        Return Forms.frmPrivateSettings
+    End Function
+
+    Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 30
+            If condition() Then Return True
+            Pump()
+        Next
+        Return condition()
+    End Function
+
     Sub Pump()
         For i As Integer = 1 To 10
             Application.DoEvents()
