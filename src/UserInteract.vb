@@ -96,6 +96,8 @@ Public Class UserInteract
                     OBD(i).bmpFace = bmpGreen
                     OBD(i).intSpeed = intObjGlobalSpeed
                     OBD(i).intSpeedStorage = OBD(i).intSpeed
+                    ' ValueChecker restores this speed on every empty cell, as New sets it for a new body.
+                    OBD(i).intActReactSpeedStorage = OBD(i).intSpeed
                     OBD(i).intCollisionType = 0
                     OBD(i).intTolerance = intObjGlobalTolerance
                     ' Bodies under 10 px in both dimensions get a collision tolerance of 1,
