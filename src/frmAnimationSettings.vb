@@ -8,7 +8,9 @@ Public Class frmAnimationSettings 'Animation settings initiates here
     Public frmHold_N, frmHold_S, frmHold_E, frmHold_W, frmHold_NW, frmHold_NE, frmHold_SW, frmHold_SE, frmHold_H As New frmFrameHolder 'animation stack forms preinitialized
 
     Private Sub frmAnimationFrames_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Places the window 20 pixels to the right of the control panel, level with its top.
+        ' Places the window 20 pixels to the right of the control panel, level with its top. Mono
+        ' would centre it after Load unless the position is manual.
+        Me.StartPosition = FormStartPosition.Manual
         Me.Location = New Point(frmControlPanel.Right + 20, frmControlPanel.Top) 'mimic the offset of its parent form
         imgPreview.Image = bmpDefaultFrame
         ' Finish in a frame holder gives the body this interval until Apply changes it.
@@ -327,7 +329,8 @@ Public Class frmAnimationSettings 'Animation settings initiates here
     End Sub
 
     Private Sub imgPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles imgPreview.Click
-        If WindowState = FormWindowState.Normal Then
+        ' Mono reads a maximised window's state back as Normal, so the border tells the views apart.
+        If Me.FormBorderStyle <> FormBorderStyle.None Then
             ' The border is removed before maximizing, so the maximized window is sized without a
             ' frame.
             Me.FormBorderStyle = FormBorderStyle.None
