@@ -36,4 +36,28 @@ Public Class WorldTests
         Assert.Equal(0, intWorldArr(body.intRight + 1 + intStartNum(body.intBottom)))
         Assert.Equal("1", Forms.frmControlPanel.lblBC_VAL.Text)
     End Sub
+
+    <Fact>
+    Public Sub SizeAndLocationStepWithinTheirLimits()
+        Dim main = Forms.frmMain
+        main.Show()
+        main.Button1.PerformClick()
+        Assert.Equal("5000", main.txtWidth.Text)
+        For i As Integer = 1 To 5
+            main.Button3.PerformClick()
+        Next
+        Assert.Equal("9000", main.txtHeight.Text)
+        Assert.Equal("Playground Cells = 45000000", main.txtStats.Text)
+
+        main.tbbGo.PerformClick()
+        main.Button7.PerformClick()
+        Assert.Equal("-40", main.txtX.Text)
+        main.Button8.PerformClick()
+        Assert.Equal("-50", main.txtX.Text)
+        ' The lowest Y puts the world's bottom edge at the working area's.
+        Dim intLowest = -(9000 - Screen.PrimaryScreen.WorkingArea.Height)
+        main.txtY.Text = intLowest + 5
+        main.Button6.PerformClick()
+        Assert.Equal("Location: X: -50 Y: " & intLowest, main.txtStats.Text)
+    End Sub
 End Class
