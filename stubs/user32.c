@@ -1,22 +1,12 @@
 /* Stand-in for the one user32.dll function the engine imports, SetWindowLong, which Mono cannot
-   find on Linux. Built beside the exe as libuser32.so; Mono's own WinForms keeps the window's
-   look, so this only records the new extended style of each window and returns the old one. */
+   find on Linux. Built beside the exe as libuser32.so. X11 has no extended window styles, so the
+   call changes nothing and answers 0, as Windows does for a window that had none. */
 #include <stdint.h>
-
-#define SLOTS 64
-static intptr_t hwnds[SLOTS];
-static int styles[SLOTS];
 
 int SetWindowLong(intptr_t hWnd, int nIndex, int dwNewLong)
 {
-    int i, old;
+    (void)hWnd;
     (void)nIndex;
-    for (i = 0; i < SLOTS && hwnds[i] != 0 && hwnds[i] != hWnd; i++)
-        ;
-    if (i == SLOTS)
-        return 0;
-    hwnds[i] = hWnd;
-    old = styles[i];
-    styles[i] = dwNewLong;
-    return old;
+    (void)dwNewLong;
+    return 0;
 }

@@ -8,7 +8,7 @@ Public Class ViewTests
     ''' <summary>
     ''' Paints the world window's picture into a bitmap the size of the world's top-left corner.
     ''' </summary>
-    Private Function Paint(ByVal booFogOnly As Boolean) As Bitmap
+    Private Function Paint() As Bitmap
         Dim bmp As New Bitmap(1500, 1000)
         Using g = Graphics.FromImage(bmp)
             g.Clear(Color.White)
@@ -51,12 +51,12 @@ Public Class ViewTests
         Scroll(graphics.panEast, 1)
         Assert.Equal(100, CInt(intFogDensity))
         Assert.Equal(-graphics.panBackground.Left, FogRect.X)
-        Dim bmp = Paint(True)
+        Dim bmp = Paint()
         Assert.InRange(bmp.GetPixel(FogRect.X + 5, FogRect.Y + 5).R, 150, 160)
 
         Scroll(graphics.panWest, intTicks + 1)
         Assert.Equal(0, CInt(intFogDensity))
-        Assert.Equal(Color.White.ToArgb, Paint(True).GetPixel(FogRect.X + 5, FogRect.Y + 5).ToArgb)
+        Assert.Equal(Color.White.ToArgb, Paint().GetPixel(FogRect.X + 5, FogRect.Y + 5).ToArgb)
     End Sub
 
     <Fact>
@@ -67,7 +67,7 @@ Public Class ViewTests
         MakeFirefly(Spawn(300, 300))
         Dim intTicks = ScrollUntilFog()
         Assert.Equal(255, CInt(intFogDensity))
-        Assert.Equal(Color.Black.ToArgb, Paint(True).GetPixel(FogRect.X + 5, FogRect.Y + 5).ToArgb)
+        Assert.Equal(Color.Black.ToArgb, Paint().GetPixel(FogRect.X + 5, FogRect.Y + 5).ToArgb)
         Scroll(graphics.panWest, intTicks)
         Assert.Equal(0, CInt(intFogDensity))
     End Sub
@@ -261,16 +261,16 @@ Public Class ViewTests
         MouseClick(MouseButtons.Left)
         ' Sorted with perspective: by depth, so the lower body covers the higher one.
         Assert.True(panel.chkSorted.Checked And panel.chkPerspective.Checked)
-        Assert.Equal(Color.Blue.ToArgb, Paint(False).GetPixel(330, 300).ToArgb)
+        Assert.Equal(Color.Blue.ToArgb, Paint().GetPixel(330, 300).ToArgb)
         ' Perspective alone: in the order of OBD, at draw height.
         panel.chkSorted.Checked = False
-        Dim bmp = Paint(False)
+        Dim bmp = Paint()
         Assert.Equal(Color.Lime.ToArgb, bmp.GetPixel(330, 300).ToArgb)
         Assert.Equal(Color.Lime.ToArgb, bmp.GetPixel(305, back.intBottom - 80).ToArgb)
         ' Neither: at size, so nothing above the body's top.
         panel.chkPerspective.Checked = False
         Assert.False(panel.chkSorted.Checked)
-        Assert.Equal(Color.White.ToArgb, Paint(False).GetPixel(305, back.intTop - 5).ToArgb)
+        Assert.Equal(Color.White.ToArgb, Paint().GetPixel(305, back.intTop - 5).ToArgb)
     End Sub
 
     <Fact>
