@@ -407,8 +407,8 @@ Public Class frmControlPanel
             lblImpShow.BackColor = Color.Orange
             lblImpShow.ForeColor = Color.White
             frmPathDisplay.Visible = True
-            frmPathDisplay.Size = Me.Size
-            frmPathDisplay.Location = Me.Location
+            frmPathDisplay.Size = frmGraphicsDevice.Size
+            frmPathDisplay.Location = frmGraphicsDevice.Location
         Else
             frmPathDisplay.Visible = False
             lblImpShow.BackColor = Color.FromArgb(&H40, &H40, &H40)

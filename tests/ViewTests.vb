@@ -233,6 +233,9 @@ Public Class ViewTests
 
         Click(panel.Label27)
         Assert.False(overlay.Visible)
+        ' Shown again, it covers the world window, not the panel.
+        Click(panel.Label27)
+        Assert.Equal(Forms.frmGraphicsDevice.Bounds, overlay.Bounds)
     End Sub
 
     <Fact>
