@@ -2,6 +2,7 @@ Public Class frmAnimationSettings 'Animation settings initiates here
     Dim intIterate As Integer 'in the animator function used to iterate the frames
     Dim strDirection As String 'in the animator function used to determine which stack to animate
     Public intHDBSubscript As Integer ' used to set the offset of the flag, so that it is known which subscript of HDB to modify
+    Dim recEditor, recPreview As Rectangle 'the window's and the preview's bounds from before full screen
     ''' <summary>
     ''' All nine holders are created together with this form and are reused on every click.
     ''' </summary>
@@ -333,6 +334,8 @@ Public Class frmAnimationSettings 'Animation settings initiates here
         If Me.FormBorderStyle <> FormBorderStyle.None Then
             ' The border is removed before maximizing, so the maximized window is sized without a
             ' frame.
+            recEditor = Me.Bounds
+            recPreview = imgPreview.Bounds
             Me.FormBorderStyle = FormBorderStyle.None
             Me.WindowState = FormWindowState.Maximized
             imgPreview.Dock = DockStyle.Fill
@@ -342,7 +345,15 @@ Public Class frmAnimationSettings 'Animation settings initiates here
             Me.WindowState = FormWindowState.Normal
             Me.FormBorderStyle = FormBorderStyle.FixedToolWindow
             imgPreview.Dock = DockStyle.None
+            ' Mono gives the preview its bounds back without moving its window, and ignores the same
+            ' bounds set again, so they are changed first.
+            imgPreview.Bounds = Rectangle.Empty
+            imgPreview.Bounds = recPreview
             imgPreview.SizeMode = PictureBoxSizeMode.Zoom
+            ' Mono keeps the window maximised after Normal until it is hidden and shown again.
+            Me.Hide()
+            Me.Bounds = recEditor
+            Me.Show()
         End If
     End Sub
 End Class

@@ -83,4 +83,25 @@ Public Class AnimationTests
         Assert.Equal(40, intGlobalInterval)
         Assert.Equal(40, editor.tmrAnimator.Interval)
     End Sub
+
+    <Fact>
+    Public Sub ASecondClickOnThePreviewGivesBackTheEditor()
+        StartWorld()
+        OpenSettings(Spawn(300, 300)).btnAnimation.PerformClick()
+        Dim editor = Forms.frmAnimationSettings
+        Pump()
+        Dim recEditor = editor.Bounds
+        Dim recPreview = editor.imgPreview.Bounds
+        Click(editor.imgPreview)
+        Assert.True(WaitFor(Function() editor.imgPreview.Width > recEditor.Width))
+        Click(editor.imgPreview)
+        Assert.True(WaitFor(Function() editor.Bounds = recEditor))
+        Assert.Equal(recPreview, editor.imgPreview.Bounds)
+        ' On the screen, the editor's corner shows the editor again, not the grey preview.
+        Dim bmp As New Bitmap(1, 1)
+        Assert.True(WaitFor(Function()
+                                Graphics.FromImage(bmp).CopyFromScreen(editor.PointToScreen(New Point(2, 2)), Point.Empty, bmp.Size)
+                                Return bmp.GetPixel(0, 0).ToArgb = editor.BackColor.ToArgb
+                            End Function))
+    End Sub
 End Class
