@@ -2,7 +2,7 @@ Public Class frmAnimationSettings 'Animation settings initiates here
     Dim intIterate As Integer 'in the animator function used to iterate the frames
     Dim strDirection As String 'in the animator function used to determine which stack to animate
     Public intHDBSubscript As Integer ' used to set the offset of the flag, so that it is known which subscript of HDB to modify
-    Dim recEditor, recPreview As Rectangle 'the window's and the preview's bounds from before full screen
+    Dim recEditor As Rectangle 'the window's bounds from before full screen
     ''' <summary>
     ''' All nine holders are created together with this form and are reused on every click.
     ''' </summary>
@@ -335,7 +335,6 @@ Public Class frmAnimationSettings 'Animation settings initiates here
             ' The border is removed before maximizing, so the maximized window is sized without a
             ' frame.
             recEditor = Me.Bounds
-            recPreview = imgPreview.Bounds
             Me.FormBorderStyle = FormBorderStyle.None
             Me.WindowState = FormWindowState.Maximized
             imgPreview.Dock = DockStyle.Fill
@@ -347,6 +346,7 @@ Public Class frmAnimationSettings 'Animation settings initiates here
             imgPreview.Dock = DockStyle.None
             ' Mono gives the preview its bounds back without moving its window, and ignores the same
             ' bounds set again, so they are changed first.
+            Dim recPreview As Rectangle = imgPreview.Bounds
             imgPreview.Bounds = Rectangle.Empty
             imgPreview.Bounds = recPreview
             imgPreview.SizeMode = PictureBoxSizeMode.Zoom
