@@ -33,11 +33,12 @@ Public Class AdjustServices
         frmMain.Refresh()
         ' The size boxes must hold integers; CInt throws otherwise.
         Dim szeSize As New Size(CInt(frmMain.txtWidth.Text), CInt(frmMain.txtHeight.Text))
+        ' The engine graphics are loaded from strDefDir, so it is set first.
+        strDefDir = My.Computer.FileSystem.CurrentDirectory
+        strDataDir = strDefDir & "\Content\System\Data\"
         InitializeGraphDev(szeSize)
         frmMain.txtStats.Text = "Job Done!"
 
-        strDefDir = My.Computer.FileSystem.CurrentDirectory
-        strDataDir = strDefDir & "\Content\System\Data\"
         frmMain.Refresh()
         intWorldSpeed = 35
         frmMain.booDispose = False
@@ -88,60 +89,60 @@ Public Class AdjustServices
         Try
             ' A missing file jumps to the Catch: images loaded before it stay set, the rest stay
             ' Nothing, and frmMain is disposed.
-            frmGraphicsDevice.panStartingPoint.BackgroundImage = Image.FromFile(strDefDir & "Content/Graphics/HOUSE.bmp")
-            frmGraphicsDevice.imgBackground.BackgroundImage = Image.FromFile(strDefDir & "Content/Graphics/BCKGR.bmp")
-            bmpDefaultFrame = CType(Image.FromFile(strDefDir & "Content/Graphics/AnFrame.bmp"), Bitmap)
-            bmpRed = CType(Image.FromFile(strDefDir & "Content/Graphics/HB_r.bmp"), Bitmap)
-            bmpBlue = CType(Image.FromFile(strDefDir & "Content/Graphics/HB_b.bmp"), Bitmap)
-            bmpGreen = CType(Image.FromFile(strDefDir & "Content/Graphics/HB_g.bmp"), Bitmap)
-            bmpWorldBrush = CType(Image.FromFile(strDefDir & "Content/Graphics/WorldBrush1.png"), Bitmap)
-            bmpWorldBrush2 = CType(Image.FromFile(strDefDir & "Content/Graphics/WorldBrush2.png"), Bitmap)
+            frmGraphicsDevice.panStartingPoint.BackgroundImage = Image.FromFile(strDefDir & "/Content/Graphics/HOUSE.bmp")
+            frmGraphicsDevice.imgBackground.BackgroundImage = Image.FromFile(strDefDir & "/Content/Graphics/BCKGR.bmp")
+            bmpDefaultFrame = CType(Image.FromFile(strDefDir & "/Content/Graphics/AnFrame.bmp"), Bitmap)
+            bmpRed = CType(Image.FromFile(strDefDir & "/Content/Graphics/HB_r.bmp"), Bitmap)
+            bmpBlue = CType(Image.FromFile(strDefDir & "/Content/Graphics/HB_b.bmp"), Bitmap)
+            bmpGreen = CType(Image.FromFile(strDefDir & "/Content/Graphics/HB_g.bmp"), Bitmap)
+            bmpWorldBrush = CType(Image.FromFile(strDefDir & "/Content/Graphics/WorldBrush1.png"), Bitmap)
+            bmpWorldBrush2 = CType(Image.FromFile(strDefDir & "/Content/Graphics/WorldBrush2.png"), Bitmap)
             bmpWB = bmpWorldBrush
 
             '//Animation array for Hero
             ReDim bmpHS(1)
-            bmpHS(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/HP.bmp"), Bitmap)
-            bmpHS(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpHS(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/HP.bmp"), Bitmap)
+            bmpHS(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for NorthSequence
             ReDim bmpNS(1)
-            bmpNS(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/North.bmp"), Bitmap)
-            bmpNS(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpNS(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/North.bmp"), Bitmap)
+            bmpNS(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for SouthSequence
             ReDim bmpSS(1)
-            bmpSS(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/South.bmp"), Bitmap)
-            bmpSS(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpSS(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/South.bmp"), Bitmap)
+            bmpSS(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for EastSequence
             ReDim bmpES(1)
-            bmpES(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/East.bmp"), Bitmap)
-            bmpES(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpES(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/East.bmp"), Bitmap)
+            bmpES(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for WestSequence
             ReDim bmpWS(1)
-            bmpWS(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/West.bmp"), Bitmap)
-            bmpWS(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpWS(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/West.bmp"), Bitmap)
+            bmpWS(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for NorthWestSequence
             ReDim bmpNWS(1)
-            bmpNWS(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/NorthWest.bmp"), Bitmap)
-            bmpNWS(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpNWS(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/NorthWest.bmp"), Bitmap)
+            bmpNWS(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for NorthEastSequence
             ReDim bmpNES(1)
-            bmpNES(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/NorthEast.bmp"), Bitmap)
-            bmpNES(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpNES(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/NorthEast.bmp"), Bitmap)
+            bmpNES(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for SouthEastSequence
             ReDim bmpSES(1)
-            bmpSES(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/SouthEast.bmp"), Bitmap)
-            bmpSES(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpSES(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/SouthEast.bmp"), Bitmap)
+            bmpSES(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
 
             '//Animation array for SouthWestSequence
             ReDim bmpSWS(1)
-            bmpSWS(0) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/SouthWest.bmp"), Bitmap)
-            bmpSWS(1) = CType(Image.FromFile(strDefDir & "Content/Graphics/Animation/MPT.bmp"), Bitmap)
+            bmpSWS(0) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/SouthWest.bmp"), Bitmap)
+            bmpSWS(1) = CType(Image.FromFile(strDefDir & "/Content/Graphics/Animation/MPT.bmp"), Bitmap)
         Catch ex As Exception
             MsgBox("Unable to locate engine graphics" & Microsoft.VisualBasic.vbCrLf & _
                    "Click ""OK"" to turn off the engine!", MsgBoxStyle.Critical, "System Read I/O Error!")

@@ -68,9 +68,8 @@ Public Class CreatePath
             Next
         Catch ex As Exception
         End Try
-        ' Leaves one default entry, point 0,0 with flag False, not Nothing; later points are
-        ' appended after it.
-        ReDim BrushModule.ptrDrawPath(0)
-        ReDim BrushModule.booFillErase(0)
+        ' Back to Nothing, so no square is painted until the next stroke starts both arrays.
+        Erase BrushModule.ptrDrawPath
+        Erase BrushModule.booFillErase
     End Sub
 End Class

@@ -22,9 +22,10 @@ Public Class EngineGraphics
         If intFireflySubscript <> -1 Then
             Try
                 ' Color.FromArgb throws when the alpha is outside 0-255, so this paint has no fog
-                ' and the Finally clamps the value for the next one. Example: 300 skips fog once,
-                ' then becomes 255.
-                e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(CInt(intFogDensity), 0, 0, 0)), FogRect)
+                ' and the Finally clamps the value for the next one.
+                Using brFogBrush As New SolidBrush(Color.FromArgb(CInt(intFogDensity), 0, 0, 0))
+                    e.Graphics.FillRectangle(brFogBrush, FogRect)
+                End Using
             Catch ex As Exception
             Finally
                 Select Case intFogDensity

@@ -203,7 +203,7 @@ Public Class EnginePhysics
         ' corner.
         If frmGraphicsDevice.panPointer.Left > HerBody.intLeft And frmGraphicsDevice.panPointer.Left < HerBody.intRight And frmGraphicsDevice.panPointer.Top < HerBody.intTop Then
             Return 1
-        ElseIf frmGraphicsDevice.panPointer.Left > HerBody.intLeft And frmGraphicsDevice.panPointer.Left < HerBody.intRight And frmGraphicsDevice.panPointer.Top > HerBody.intTop Then
+        ElseIf frmGraphicsDevice.panPointer.Left > HerBody.intLeft And frmGraphicsDevice.panPointer.Left < HerBody.intRight And frmGraphicsDevice.panPointer.Top > HerBody.intBottom Then
             Return 3
         ElseIf frmGraphicsDevice.panPointer.Left < HerBody.intLeft And frmGraphicsDevice.panPointer.Top > HerBody.intTop And frmGraphicsDevice.panPointer.Top < HerBody.intBottom Then
             Return 2

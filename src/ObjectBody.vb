@@ -194,11 +194,12 @@ Imports System.Threading
         Const booINCREASE As Boolean = 1
         Select Case booIncreaseOrDecrease
             Case Not booINCREASE
-                ' With smooth fog checked, density moves 50 per move. Unchecked, it jumps straight
-                ' to 0 or 255.
+                ' With smooth fog checked, density moves 50 per move and stops at 0 or 255.
+                ' Unchecked, it jumps straight to 0 or 255.
                 If frmControlPanel.chkSmoothFog.CheckState = CheckState.Checked Then
                     If intFogDensity > 0 Then
                         intFogDensity = intFogDensity - 50
+                        If intFogDensity < 0 Then intFogDensity = 0
                     End If
                 Else
                     intFogDensity = 0
@@ -207,6 +208,7 @@ Imports System.Threading
                 If frmControlPanel.chkSmoothFog.CheckState = CheckState.Checked Then
                     If intFogDensity < 255 Then
                         intFogDensity = intFogDensity + 50
+                        If intFogDensity > 255 Then intFogDensity = 255
                     End If
                 Else
                     intFogDensity = 255

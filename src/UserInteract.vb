@@ -364,6 +364,8 @@ Public Class UserInteract
                     OBD(i).bmpFace = bmpRed
                     If OBD(i).booIsFirefly = True Then
                         frmPrivateSettings.chkFirefly.CheckState = CheckState.Checked
+                    Else
+                        frmPrivateSettings.chkFirefly.CheckState = CheckState.Unchecked
                     End If
                     ' Collision types outside 0 to 8 leave the combo box text unchanged.
                     Select Case OBD(i).intCollisionType

@@ -298,8 +298,9 @@ Public Class frmAnimationSettings 'Animation settings initiates here
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
             If IsNumeric(txtInterval.Text) Then
-                ' The string is compared as a number, so "024" and "24.0" both pass.
-                If txtInterval.Text <= 0 Then
+                ' The number is rounded before it is compared, so "024" and "24.0" pass and "0.3"
+                ' is refused as 0.
+                If CInt(txtInterval.Text) <= 0 Then
                     MsgBox("Values must be greater than 0!", MsgBoxStyle.Exclamation, "Invalid Argument")
                     ' 24 ms matches the default interval set in the designer.
                     txtInterval.Text = 24

@@ -181,10 +181,15 @@ Public Class frmGraphicsDevice
         Dim intObjectIDResult As Integer
 
         If frmControlPanel.lblIMP.BackColor <> Color.Orange Then
-            intObjectIDResult = intWorldArr(panPointer.Left + intStartNum(panPointer.Top))
-            If e.Button = Windows.Forms.MouseButtons.Left Then
-                UsrInteract.MouseClickManipulator(3, intObjectIDResult)
-            End If
+            Try
+                ' As in MouseClick, an index out of range is swallowed and the click does nothing.
+                intObjectIDResult = intWorldArr(panPointer.Left + intStartNum(panPointer.Top))
+                If e.Button = Windows.Forms.MouseButtons.Left Then
+                    UsrInteract.MouseClickManipulator(3, intObjectIDResult)
+                End If
+            Catch ex As Exception
+
+            End Try
         End If
 
     End Sub

@@ -61,6 +61,10 @@ Public Class BodyTests
         Tick(graphics.tmrObjMove)
         Assert.Equal(New Point(305, 295), body.ptrLocXY)
         Assert.Equal(12, body.intDirection)
+        ' With the pointer inside the body, it stays put.
+        PointAt(320, 310)
+        Tick(graphics.tmrObjMove)
+        Assert.Equal(New Point(305, 295), body.ptrLocXY)
 
         Key(Keys.W, True)
         Assert.False(graphics.tmrObjMove.Enabled)

@@ -53,8 +53,12 @@ Public Class ViewTests
         Assert.Equal(-graphics.panBackground.Left, FogRect.X)
         Dim bmp = Paint()
         Assert.InRange(bmp.GetPixel(FogRect.X + 5, FogRect.Y + 5).R, 150, 160)
+        ' It stops at 255, the darkest fog, and on the way back at 0.
+        Scroll(graphics.panEast, 4)
+        Assert.Equal(255, CInt(intFogDensity))
+        Assert.Equal(Color.Black.ToArgb, Paint().GetPixel(FogRect.X + 5, FogRect.Y + 5).ToArgb)
 
-        Scroll(graphics.panWest, intTicks + 1)
+        Scroll(graphics.panWest, intTicks + 5)
         Assert.Equal(0, CInt(intFogDensity))
         Assert.Equal(Color.White.ToArgb, Paint().GetPixel(FogRect.X + 5, FogRect.Y + 5).ToArgb)
     End Sub
