@@ -6,44 +6,44 @@ Public Class ActReact
     Private intStartPos As Integer
     Private intEndPos As Integer
     Private intName As Integer
-    Public Sub ArrScanner(ByVal HerBody As ObjectBody, ByVal intSpeed As Integer, ByVal szeWrldSize As Size) 'Call For Each Movement Cycle
+    Public Sub ArrScanner(ByVal HeroBody As ObjectBody, ByVal intSpeed As Integer, ByVal szeWrldSize As Size) 'Call For Each Movement Cycle
         ' intStartNum(row) is the flat index where that row begins, so adding the column gives the
         ' cell. The box starts intSpeed rows above the body and intSpeed columns either side.
-        intStartPos = HerBody.intLeft + intStartNum(HerBody.intTop - intSpeed)
-        intEndPos = HerBody.intRight + intStartNum(HerBody.intTop - intSpeed)
+        intStartPos = HeroBody.intLeft + intStartNum(HeroBody.intTop - intSpeed)
+        intEndPos = HeroBody.intRight + intStartNum(HeroBody.intTop - intSpeed)
         intStartPos -= intSpeed
         intEndPos += intSpeed
 
         ' Covers intHeight + 2 * intSpeed + 1 rows; nothing bounds-checks, so the box must stay
         ' inside intWorldArr.
-        For UpDown = 0 To HerBody.intHeight + (intSpeed * 2)
+        For UpDown = 0 To HeroBody.intHeight + (intSpeed * 2)
             For ArrSub = intStartPos To intEndPos
                 ' Reactor runs once per matching cell, so one touching object can trigger it many
                 ' times in a cycle.
-                If intWorldArr(ArrSub) <> HerBody.intName And intWorldArr(ArrSub) > 0 Then
+                If intWorldArr(ArrSub) <> HeroBody.intName And intWorldArr(ArrSub) > 0 Then
                     intName = intWorldArr(ArrSub)
-                    Reactor(HerBody, intName)
+                    Reactor(HeroBody, intName)
                 End If
             Next
             intStartPos += szeWrldSize.Width
             intEndPos += szeWrldSize.Width
         Next
     End Sub
-    Private Sub Reactor(ByVal HerBody As ObjectBody, ByVal intName As Integer) 'Order Analyzer
+    Private Sub Reactor(ByVal HeroBody As ObjectBody, ByVal intName As Integer) 'Order Analyzer
         ' Types not listed cause no reaction. 7 and 8 act only on the other object.
-        Select Case HerBody.intCollisionType
+        Select Case HeroBody.intCollisionType
             Case 1 'Kill Enemy
-                Action_Kill(HerBody, intName)
+                Action_Kill(HeroBody, intName)
             Case 2
-                HerBody.DeactivateMe() 'Suicide
+                HeroBody.DeactivateMe() 'Suicide
             Case 3 'SuicideKill
-                Action_Suicide(HerBody, intName)
+                Action_Suicide(HeroBody, intName)
             Case 4 'FreezeEnemy
-                Action_FreezeEnemy(HerBody, intName)
+                Action_FreezeEnemy(HeroBody, intName)
             Case 5 'FreezeMe
-                Action_FreezeMe(HerBody)
+                Action_FreezeMe(HeroBody)
             Case 6 'FreezeMeEnemy
-                Action_FreezeMeEnemy(HerBody, CStr(intName))
+                Action_FreezeMeEnemy(HeroBody, CStr(intName))
             Case 7 'UnFreeze
                 Action_UnFreeze(intName)
             Case 8 'Unfreeze & Spread
@@ -73,7 +73,7 @@ Public Class ActReact
             Case Else
         End Select
     End Function
-    Private Sub Action_Kill(ByVal HerBody As ObjectBody, ByVal intName As Integer)
+    Private Sub Action_Kill(ByVal HeroBody As ObjectBody, ByVal intName As Integer)
         Dim LoopObject As Integer
         For LoopObject = 0 To UBound(OBD)
             If OBD(LoopObject).intName = intName Then
@@ -82,11 +82,11 @@ Public Class ActReact
             End If
         Next
     End Sub
-    Private Sub Action_Suicide(ByVal HerBody As ObjectBody, ByVal intName As Integer)
-        Action_Kill(HerBody, intName)
-        HerBody.DeactivateMe()
+    Private Sub Action_Suicide(ByVal HeroBody As ObjectBody, ByVal intName As Integer)
+        Action_Kill(HeroBody, intName)
+        HeroBody.DeactivateMe()
     End Sub
-    Private Sub Action_FreezeEnemy(ByVal HerBody As ObjectBody, ByVal intName As Integer)
+    Private Sub Action_FreezeEnemy(ByVal HeroBody As ObjectBody, ByVal intName As Integer)
         Dim LoopObject As Integer
         For LoopObject = 0 To UBound(OBD)
             ' The speed check keeps repeat hits from overwriting the stored speed with 0.
@@ -98,16 +98,16 @@ Public Class ActReact
             End If
         Next
     End Sub
-    Private Sub Action_FreezeMe(ByVal HerBody As ObjectBody)
-        If HerBody.intSpeed > 0 Then
-            HerBody.intSpeedStorage = HerBody.intSpeed
-            HerBody.intSpeed = 0
-            HerBody.bmpFace = bmpBlue
+    Private Sub Action_FreezeMe(ByVal HeroBody As ObjectBody)
+        If HeroBody.intSpeed > 0 Then
+            HeroBody.intSpeedStorage = HeroBody.intSpeed
+            HeroBody.intSpeed = 0
+            HeroBody.bmpFace = bmpBlue
         End If
     End Sub
-    Private Sub Action_FreezeMeEnemy(ByVal HerBody As ObjectBody, ByVal strName As String)
-        Action_FreezeEnemy(HerBody, CInt(strName))
-        Action_FreezeMe(HerBody)
+    Private Sub Action_FreezeMeEnemy(ByVal HeroBody As ObjectBody, ByVal strName As String)
+        Action_FreezeEnemy(HeroBody, CInt(strName))
+        Action_FreezeMe(HeroBody)
     End Sub
     Private Sub Action_UnFreeze(ByVal intName As Integer)
         Dim LoopObject As Integer
