@@ -70,12 +70,12 @@ Public Class AdjustServices
 
         frmGraphicsDevice.panSoundMarker.Size = New Size(0, 0)
         frmGraphicsDevice.panSoundMarker.Visible = False
-        Dim intFdo(1) As Integer
+        Dim intBackgroundOffset(1) As Integer
         ' Screen centre in the background panel's coordinates. Example: working area 1920 x 1040
         ' with the panel at 100, 50 gives 860, 470.
-        intFdo(0) = 0 - frmGraphicsDevice.panBackground.Location.X
-        intFdo(1) = 0 - frmGraphicsDevice.panBackground.Location.Y
-        frmGraphicsDevice.panSoundMarker.Location = New Point((Screen.PrimaryScreen.WorkingArea.Width \ 2) + intFdo(0), (Screen.PrimaryScreen.WorkingArea.Height \ 2) + intFdo(1))
+        intBackgroundOffset(0) = 0 - frmGraphicsDevice.panBackground.Location.X
+        intBackgroundOffset(1) = 0 - frmGraphicsDevice.panBackground.Location.Y
+        frmGraphicsDevice.panSoundMarker.Location = New Point((Screen.PrimaryScreen.WorkingArea.Width \ 2) + intBackgroundOffset(0), (Screen.PrimaryScreen.WorkingArea.Height \ 2) + intBackgroundOffset(1))
 
         frmGraphicsDevice.panStartingPoint.Location = frmGraphicsDevice.panSoundMarker.Location
         ' Subtracting the centre again leaves the negated background position, then it moves 40
@@ -155,7 +155,7 @@ Public Class AdjustServices
             If OBD(LoopObject).booIsAlive = True Then intDrawPriority(LoopObject) = OBD(LoopObject).intTop
         Next
         ' After sorting, slots hold tops in ascending order and no longer line up with OBD
-        ' indices; DrawMethod1 matches objects back by intTop.
+        ' indices; DrawSortedPerspective matches objects back by intTop.
         Array.Sort(intDrawPriority)
     End Sub
 

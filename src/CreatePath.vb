@@ -39,13 +39,13 @@ Public Class CreatePath
         End If
     End Sub
     Public Sub On_Paint(ByVal e As PaintEventArgs)
-        Dim ptrCurrentLocation As Integer
+        Dim intCurrentLocation As Integer
         e.Graphics.SmoothingMode = SmoothingMode.HighSpeed
         If BrushModule.ptrDrawPath Is Nothing Then Exit Sub
         Try
-            For ptrCurrentLocation = 0 To UBound(BrushModule.ptrDrawPath)
-                BrushModule.recMyRect.Location = BrushModule.ptrDrawPath(ptrCurrentLocation)
-                Select Case BrushModule.booFillErase(ptrCurrentLocation)
+            For intCurrentLocation = 0 To UBound(BrushModule.ptrDrawPath)
+                BrushModule.recMyRect.Location = BrushModule.ptrDrawPath(intCurrentLocation)
+                Select Case BrushModule.booFillErase(intCurrentLocation)
                     Case False
                         e.Graphics.FillRectangle(BrushModule.brWhiteBrush, BrushModule.recMyRect)
                     Case True

@@ -10,13 +10,13 @@ Public Class EngineGraphics
         ' Only sorted with perspective uses depth ordering; sorted alone draws the same as no
         ' options, in array order.
         If frmControlPanel.chkSorted.Checked = True And frmControlPanel.chkPerspective.Checked = True Then
-            DrawMethod1(e)
+            DrawSortedPerspective(e)
         ElseIf frmControlPanel.chkSorted.Checked = False And frmControlPanel.chkPerspective.Checked = False Then
-            DrawMethod3(e)
+            DrawFlat(e)
         ElseIf frmControlPanel.chkSorted.Checked = False And frmControlPanel.chkPerspective.Checked = True Then
-            DrawMethod2(e)
+            DrawPerspective(e)
         ElseIf frmControlPanel.chkSorted.Checked = True And frmControlPanel.chkPerspective.Checked = False Then
-            DrawMethod3(e)
+            DrawFlat(e)
         End If
         ' Fog is painted after the objects so it darkens them.
         If intFireflySubscript <> -1 Then
@@ -37,7 +37,7 @@ Public Class EngineGraphics
             End Try
         End If
     End Sub
-    Public Sub DrawMethod1(ByVal e As PaintEventArgs)
+    Public Sub DrawSortedPerspective(ByVal e As PaintEventArgs)
         Dim LoopObject, LoopObject2 As Integer
         Try
             ' Tops are sorted ascending, so objects with a smaller intTop are drawn first and
@@ -52,7 +52,7 @@ Public Class EngineGraphics
         End Try
     End Sub
 
-    Public Sub DrawMethod2(ByVal e As PaintEventArgs)
+    Public Sub DrawPerspective(ByVal e As PaintEventArgs)
         Dim LoopObject2 As Integer
         Try
             For LoopObject2 = 0 To UBound(OBD)
@@ -61,7 +61,7 @@ Public Class EngineGraphics
         Catch ex As Exception
         End Try
     End Sub
-    Public Sub DrawMethod3(ByVal e As PaintEventArgs)
+    Public Sub DrawFlat(ByVal e As PaintEventArgs)
         Dim LoopObject2 As Integer
         Try
             For LoopObject2 = 0 To UBound(OBD)

@@ -8,7 +8,7 @@ Public Class frmAnimationSettings 'Animation settings initiates here
     ''' </summary>
     Public frmHold_N, frmHold_S, frmHold_E, frmHold_W, frmHold_NW, frmHold_NE, frmHold_SW, frmHold_SE, frmHold_H As New frmFrameHolder 'animation stack forms preinitialized
 
-    Private Sub frmAnimationFrames_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAnimationSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Places the window 20 pixels to the right of the control panel, level with its top. Mono
         ' would centre it after Load unless the position is manual.
         Me.StartPosition = FormStartPosition.Manual

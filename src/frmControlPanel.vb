@@ -151,7 +151,7 @@ Public Class frmControlPanel
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrChangeVal.Tick
+    Private Sub tmrChangeVal_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrChangeVal.Tick
         UsrInteract.ChangeVal(intArg, lblWidth, lblHeight, lblSpeed, lblCDT)
     End Sub
 
@@ -174,7 +174,7 @@ Public Class frmControlPanel
     ''' tick. Errors are swallowed, and the timer stops and the graphics window is maximized only
     ''' after a delete succeeds.
     ''' </summary>
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUsrManualCheck.Tick
+    Private Sub tmrUsrManualCheck_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUsrManualCheck.Tick
         Try
             My.Computer.FileSystem.DeleteDirectory("Kill", FileIO.DeleteDirectoryOption.DeleteAllContents)
             frmGraphicsDevice.WindowState = FormWindowState.Maximized

@@ -29,7 +29,7 @@ Public Class frmFrameHolder
                 MdiChildren(intCount).Text -= 1
             Next
             intFrameWinCount -= 1
-            AdustFrameWinPos()
+            AdjustFrameWinPos()
             ' This shows one less than the number of children present at this moment.
             CountNum.Text = "F = " & MdiChildren.Count - 1
         Catch ex As Exception
@@ -155,7 +155,7 @@ Public Class frmFrameHolder
             frmFrameWin.Text = intFrameWinCount
             frmFrameWin.MdiParent = Me
             frmFrameWin.Show()
-            AdustFrameWinPos()
+            AdjustFrameWinPos()
             frmFrameWin.intSubscriptHB = intSubscriptHBD
             frmFrameWin.Name = strName
 
@@ -197,7 +197,7 @@ Public Class frmFrameHolder
                     frmFrameWin.Text = intFrameWinCount
                     frmFrameWin.MdiParent = Me
                     frmFrameWin.Show()
-                    AdustFrameWinPos()
+                    AdjustFrameWinPos()
                     frmFrameWin.intSubscriptHB = intSubscriptHBD
                     frmFrameWin.Name = ofd.FileNames(intCount)
                     frmFrameWin.imgFrame.Image = Image.FromFile(ofd.FileNames(intCount))
@@ -212,7 +212,7 @@ Public Class frmFrameHolder
     ''' The window numbered n goes to x = (n - 1) * 173, so frame 3 sits at 346. Position comes from
     ''' the title, not from the order in MdiChildren.
     ''' </summary>
-    Public Sub AdustFrameWinPos() 'ADJUST WINDOW POS IF POSSIBLE
+    Public Sub AdjustFrameWinPos() 'ADJUST WINDOW POS IF POSSIBLE
         Dim intCount As Integer
         For intCount = 0 To UBound(MdiChildren)
             ' This fails on a title that is not a number.
