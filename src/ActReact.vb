@@ -43,7 +43,7 @@ Public Class ActReact
             Case 5 'FreezeMe
                 Action_FreezeMe(HeroBody)
             Case 6 'FreezeMeEnemy
-                Action_FreezeMeEnemy(HeroBody, CStr(intName))
+                Action_FreezeMeEnemy(HeroBody, intName)
             Case 7 'UnFreeze
                 Action_UnFreeze(intName)
             Case 8 'Unfreeze & Spread
@@ -105,8 +105,8 @@ Public Class ActReact
             HeroBody.bmpFace = bmpBlue
         End If
     End Sub
-    Private Sub Action_FreezeMeEnemy(ByVal HeroBody As ObjectBody, ByVal strName As String)
-        Action_FreezeEnemy(HeroBody, CInt(strName))
+    Private Sub Action_FreezeMeEnemy(ByVal HeroBody As ObjectBody, ByVal intName As Integer)
+        Action_FreezeEnemy(HeroBody, intName)
         Action_FreezeMe(HeroBody)
     End Sub
     Private Sub Action_UnFreeze(ByVal intName As Integer)

@@ -17,12 +17,12 @@ Public Class AdjustServices
         ' Example, width 100: 1, 101, 201. The last entry is one past the final cell.
         ReDim intStartNum(szeSize.Height)
 
-        For intCount = 0 To CInt(szeSize.Height)
+        For intCount = 0 To szeSize.Height
             If intCount = 0 Then
                 intArrVal += 1
                 intStartNum(0) = intArrVal
             ElseIf intCount > 0 Then
-                intArrVal += CInt(szeSize.Width)
+                intArrVal += szeSize.Width
                 intStartNum(intCount) = intArrVal
             End If
         Next

@@ -63,7 +63,7 @@ Public Class CreatePath
         Try
             For LoopObject = 0 To UBound(OBD)
                 If OBD(LoopObject).booIsAlive = True Then
-                    EngPhys.CleanOrFill(OBD(LoopObject), CType(frmGraphicsDevice.panBackground.Size, Size), OBD(LoopObject).intName)
+                    EngPhys.CleanOrFill(OBD(LoopObject), frmGraphicsDevice.panBackground.Size, OBD(LoopObject).intName)
                 End If
             Next
         Catch ex As Exception

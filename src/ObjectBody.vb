@@ -127,7 +127,7 @@ Imports System.Threading
         End Set
     End Property
     Private Sub IncreaseDecreaseAudio(ByVal booIncreaseOrDecrease As Boolean)
-        Const booINCREASE As Boolean = 1
+        Const booINCREASE As Boolean = True
         'necessary for use in select case
         Select Case booIncreaseOrDecrease
             Case booINCREASE
@@ -191,7 +191,7 @@ Imports System.Threading
         End If
     End Sub
     Private Sub FogDensity(ByVal booIncreaseOrDecrease As Boolean)
-        Const booINCREASE As Boolean = 1
+        Const booINCREASE As Boolean = True
         Select Case booIncreaseOrDecrease
             Case Not booINCREASE
                 ' With smooth fog checked, density moves 50 per move and stops at 0 or 255.

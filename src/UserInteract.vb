@@ -82,15 +82,14 @@ Public Class UserInteract
                 If OBD(i).booIsAlive = False Then
                     booObjectCreated = True
                     OBD(i).booIsAlive = True
-                    OBD(i).LocChange = New Point(frmGraphicsDevice.panStartingPoint.Location)
+                    OBD(i).LocChange = frmGraphicsDevice.panStartingPoint.Location
                     ' Bodies taller than 10 keep half their height as their size but draw at full
                     ' height. For example, 30 gives a size height of 15 and a draw height of 30.
                     If szeObjGlobalSize.Height <= 10 Then
                         OBD(i).ObjSizeChange = szeObjGlobalSize
                         OBD(i).intObjDrawHeight = szeObjGlobalSize.Height
                     Else
-                        Dim sz As New Size(szeObjGlobalSize.Width, szeObjGlobalSize.Height \ 2)
-                        OBD(i).ObjSizeChange = sz
+                        OBD(i).ObjSizeChange = New Size(szeObjGlobalSize.Width, szeObjGlobalSize.Height \ 2)
                         OBD(i).intObjDrawHeight = szeObjGlobalSize.Height
                     End If
                     OBD(i).bmpFace = bmpGreen
@@ -113,7 +112,7 @@ Public Class UserInteract
                     booObjectCreated = True
                     frmControlPanel.lblHBD.Text = "HBD size: " & UBound(OBD)
 
-                    If frmControlPanel.chkAnimated.CheckState = CheckState.Checked = True Then
+                    If frmControlPanel.chkAnimated.CheckState = CheckState.Checked Then
 
                         OBD(i).bmpNorthStack = bmpNS
                         OBD(i).bmpSouthStack = bmpSS
@@ -165,13 +164,12 @@ Public Class UserInteract
         Dim objNew As New ObjectBody
         With objNew
             .booIsAlive = True
-            .LocChange = New Point(frmGraphicsDevice.panStartingPoint.Location)
+            .LocChange = frmGraphicsDevice.panStartingPoint.Location
             If szeObjGlobalSize.Height <= 10 Then
                 .ObjSizeChange = szeObjGlobalSize
                 .intObjDrawHeight = szeObjGlobalSize.Height
             Else
-                Dim sz As New Size(szeObjGlobalSize.Width, szeObjGlobalSize.Height \ 2)
-                .ObjSizeChange = sz
+                .ObjSizeChange = New Size(szeObjGlobalSize.Width, szeObjGlobalSize.Height \ 2)
                 .intObjDrawHeight = szeObjGlobalSize.Height
             End If
             .bmpFace = bmpGreen
@@ -196,7 +194,7 @@ Public Class UserInteract
             Catch ex As Exception
 
             End Try
-            If frmControlPanel.chkAnimated.CheckState = CheckState.Checked = True Then
+            If frmControlPanel.chkAnimated.CheckState = CheckState.Checked Then
 
                 .bmpNorthStack = bmpNS
                 .bmpSouthStack = bmpSS

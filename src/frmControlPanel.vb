@@ -204,21 +204,18 @@ Public Class frmControlPanel
     ''' leave it orange.
     ''' </summary>
     Private Sub Label18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label18.Click
-        Dim TRUE_ As Boolean = True
-        Dim FALSE_ As Boolean = False
-
         Select Case booSelectBySize
-            Case FALSE_
+            Case False
                 tmrClrChange.Start()
                 booSelectBySize = True
-                lblCtrl.Enabled = FALSE_
-            Case TRUE_
+                lblCtrl.Enabled = False
+            Case True
                 Label17.BackColor = Color.FromArgb(&H40, &H40, &H40)
                 Label17.ForeColor = Color.FromArgb(&HC0, &HC0, &HFF)
                 tmrClrChange.Stop()
-                booSelectBySize = FALSE_
+                booSelectBySize = False
                 Cursor.Show()
-                lblCtrl.Enabled = TRUE_
+                lblCtrl.Enabled = True
         End Select
 
     End Sub

@@ -42,7 +42,7 @@ Public Class frmMain
          tbbGo.Text = "Start"
          grpLoc.Visible = True
          System.Windows.Forms.Cursor.Position = Me.Location
-         System.Windows.Forms.Cursor.Position = System.Windows.Forms.Cursor.Position + CType(New System.Drawing.Point(100, 200), System.Drawing.Size)
+         System.Windows.Forms.Cursor.Position = System.Windows.Forms.Cursor.Position + New System.Drawing.Size(100, 200)
       Else
          txtStats.Text = "Playground Cells = " & txtWidth.Text * txtHeight.Text
          AdjServ.InitializeWorldSettings()
@@ -53,7 +53,7 @@ Public Class frmMain
       Me.Height = 167
       tbbGo.Top = 90
       System.Windows.Forms.Cursor.Position = Me.Location
-      System.Windows.Forms.Cursor.Position = System.Windows.Forms.Cursor.Position + CType(New System.Drawing.Point(100, 120), System.Drawing.Size)
+      System.Windows.Forms.Cursor.Position = System.Windows.Forms.Cursor.Position + New System.Drawing.Size(100, 120)
    End Sub
 
    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click

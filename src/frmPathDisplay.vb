@@ -85,7 +85,6 @@ Public Class frmPathDisplay
 
     Private Sub On_Paint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim i As Integer
-        Dim j As Boolean = True
 
         'prevent the paint event from activating before the Array has been defined
         If ptrDrawPath Is Nothing Then Exit Sub
@@ -98,7 +97,7 @@ Public Class frmPathDisplay
                 recMyRect.Location = ptrDrawPath(i)
                 If booFillErase(i) = False Then
                     e.Graphics.FillRectangle(brWhiteBrush, recMyRect)
-                ElseIf booFillErase(i) = j Then
+                ElseIf booFillErase(i) = True Then
                     ' Painting fuchsia turns the square transparent, so a True entry erases rather
                     ' than draws.
                     e.Graphics.FillRectangle(brPinkBrush, recMyRect)
