@@ -76,6 +76,16 @@ Module Program
         Return Forms.frmPrivateSettings
     End Function
 
+    ''' <summary>
+    ''' Ticks Firefly in the body's settings and applies it.
+    ''' </summary>
+    Sub MakeFirefly(ByVal body As ObjectBody)
+        Dim dlg = OpenSettings(body)
+        dlg.chkFirefly.Checked = True
+        dlg.btnApply.PerformClick()
+        dlg.Close()
+    End Sub
+
     Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
         For i As Integer = 1 To 30
             If condition() Then Return True

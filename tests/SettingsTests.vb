@@ -81,22 +81,16 @@ Public Class SettingsTests
         Assert.Equal(-1, intFireflySubscript)
         Dim first = Spawn(100, 300)
         Dim second = Spawn(300, 300)
-        Dim dlg = OpenSettings(first)
-        dlg.chkFirefly.Checked = True
-        dlg.btnApply.PerformClick()
-        dlg.Close()
+        MakeFirefly(first)
         Assert.Equal(0, intFireflySubscript)
         Assert.True(first.booIsFirefly)
         Assert.Equal(Forms.frmGraphicsDevice.ClientSize, FogRect.Size)
 
-        dlg = OpenSettings(second)
-        dlg.chkFirefly.Checked = True
-        dlg.btnApply.PerformClick()
-        dlg.Close()
+        MakeFirefly(second)
         Assert.Equal(1, intFireflySubscript)
         Assert.False(first.booIsFirefly)
 
-        dlg = OpenSettings(second)
+        Dim dlg = OpenSettings(second)
         Assert.True(dlg.chkFirefly.Checked)
         dlg.chkFirefly.Checked = False
         dlg.btnApply.PerformClick()

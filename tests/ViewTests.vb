@@ -17,13 +17,6 @@ Public Class ViewTests
         Return bmp
     End Function
 
-    Private Sub MakeFirefly(ByVal body As ObjectBody)
-        Dim dlg = OpenSettings(body)
-        dlg.chkFirefly.Checked = True
-        dlg.btnApply.PerformClick()
-        dlg.Close()
-    End Sub
-
     Private Sub Scroll(ByVal pan As Panel, ByVal intTicks As Integer)
         Raise(pan, "OnMouseEnter", EventArgs.Empty)
         Tick(Forms.frmGraphicsDevice.tmrWorldMove, intTicks)
